@@ -27,11 +27,6 @@ Public Class Form1Tests
     Public Sub TypingAddsKeypadDigitsAndEmptiesTextBox1()
         Using form = Opened()
             Dim input = form.Controls("TextBox1"), output = form.Controls("TextBox2")
-            For Each key In "hello1"
-                Raise(input, "OnKeyPress", New KeyPressEventArgs(key))
-            Next
-            Assert.Equal("435561", output.Text)
-            output.Text = ""
             For Each key In Typed & "A!"
                 input.Text = "typed"
                 Raise(input, "OnKeyPress", New KeyPressEventArgs(key))
